@@ -1,0 +1,3 @@
+Public Class Terms
+
+End Class

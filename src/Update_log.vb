@@ -1,0 +1,3 @@
+Public Class Update_log
+
+End Class
