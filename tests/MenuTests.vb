@@ -1,0 +1,69 @@
+Public Class MenuTests
+    Inherits WindowTest
+
+    Public Sub New()
+        SiteVersion("1.1.1.0")
+        Start("Completed")
+        Pump()
+        ' The first tick hid the window to the tray: open it again, as the user does, to click in it.
+        Window.Show()
+    End Sub
+
+    <Fact>
+    Public Sub CheckForUpdatesSaysUpToDateOrOpensUpdateWindow()
+        Assert.Equal({"This software is upto date"}, Answer(AddressOf Window.CheckForUpdatesToolStripMenuItem1.PerformClick))
+        SiteVersion("1.2.0.0")
+        Assert.Empty(Answer(AddressOf Window.CheckForUpdatesToolStripMenuItem1.PerformClick))
+        Assert.Single(Open("Updatewindow"))
+    End Sub
+
+    <Fact>
+    Public Sub SaveStoresBoxesAndStartOnStartupRunValue()
+        Window.chkCaps.Checked = True
+        Window.chkStartup.Checked = True
+        Assert.Equal({"Your settings have been saved."}, Answer(AddressOf Window.save.PerformClick))
+        Settings.Reload()
+        Assert.Equal("yes", Settings.CAPsSet)
+        Assert.Equal("no", Settings.NUMSet)
+        Assert.Equal("yes", Settings.STARTUPSet)
+        Assert.Equal(Application.ExecutablePath, RunValue())
+        Window.chkStartup.Checked = False
+        Answer(AddressOf Window.save.PerformClick)
+        Assert.Null(RunValue())
+    End Sub
+
+    <Fact>
+    Public Sub ShowCurrentStateGivesNumAndCapsLockAndCalibrateCompletes()
+        Press("key Caps_Lock")
+        Try
+            Assert.Equal({"Number lock is switched off", "Caps lock is switched on"}, Answer(AddressOf Window.force.PerformClick))
+        Finally
+            Press("key Caps_Lock")
+        End Try
+        Assert.Equal({"Calibration Complete."}, Answer(AddressOf Window.calibrate.PerformClick))
+    End Sub
+
+    <Fact>
+    Public Sub TrayDoubleClickShowsWindowAndCloseOrExitHidesIt()
+        Window.Hide()
+        Window.num.GetType().GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Window.num, {New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)})
+        Assert.True(Window.Visible)
+        Window.Close()
+        Assert.False(Window.Visible)
+        Window.Show()
+        Window.ExitToolStripMenuItem.PerformClick()
+        Assert.False(Window.Visible)
+        Assert.False(Window.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub MenusOpenTermsAboutAndUpdateLog()
+        Window.TermsOfUseToolStripMenuItem.PerformClick()
+        Window.AboutToolStripMenuItem.PerformClick()
+        Window.UpdateLogToolStripMenuItem.PerformClick()
+        Assert.Single(Open("Terms"))
+        Assert.Contains("Version 1.1.1.0", CType(Open("About").Single(), About).Details.Text)
+        Assert.Single(Open("Update_log"))
+    End Sub
+
+End Class

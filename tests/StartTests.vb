@@ -1,0 +1,45 @@
+Public Class StartTests
+    Inherits WindowTest
+
+    <Fact>
+    Public Sub LoadsMinimizedWithBoxesFromSettingsAndHidesOnFirstTick()
+        SiteVersion("1.1.1.0")
+        Start("Completed", "NUMSet", "SHIFTSet")
+        Assert.Equal(FormWindowState.Minimized, LoadedState)
+        Assert.True(Window.chkNum.Checked)
+        Assert.True(Window.chkShift.Checked)
+        Assert.False(Window.chkCaps.Checked)
+        ' With the network seen, the advert area stays shown.
+        Assert.True(Window.Ad.Visible)
+        Pump()
+        Assert.False(Window.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub FirstRunShowsTermsNoticeAddsRunValueAndSavesRunonce()
+        SiteVersion("1.1.1.0")
+        Assert.Null(RunValue())
+        Assert.Equal({"By using this software you agree to abide by the terms and conditions. You can view these by going File > Terms of use"}, Start("no"))
+        Assert.Equal(Application.ExecutablePath, RunValue())
+        Settings.Reload()
+        Assert.Equal("Completed", Settings.Runonce)
+        Window.Dispose()
+        Window = New CaPNotifier
+        Assert.Empty(Answer(AddressOf Window.Show))
+    End Sub
+
+    <Fact>
+    Public Sub UpdateWindowOpensOnlyForAnotherSiteVersionAndCancelCloses()
+        SiteVersion("1.1.1.0")
+        Start("Completed")
+        Assert.Empty(Open("Updatewindow"))
+        Dispose()
+        SiteVersion("1.2.0.0")
+        Start("Completed")
+        Dim update = CType(Open("Updatewindow").Single(), Updatewindow)
+        update.Cancel_Button.PerformClick()
+        Assert.Equal(DialogResult.Cancel, update.DialogResult)
+        Assert.Empty(Open("Updatewindow"))
+    End Sub
+
+End Class
