@@ -11,6 +11,13 @@ Public MustInherit Class WindowTest
     Friend Shared ReadOnly Settings As Caps_Lock_Key_Version_1.My.MySettings = Caps_Lock_Key_Version_1.My.MySettings.Default
     Protected Const RunKey As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\Run"
 
+    Friend Window As CaPNotifier
+    Protected LoadedState As FormWindowState
+    ''' <summary>Title and text of each balloon shown from the tray icon, in order.</summary>
+    Protected ReadOnly Balloons As New List(Of String)
+    Private Watcher As Timer
+    Private LastBalloon As Form
+
     Shared Sub New()
         IO.Directory.CreateDirectory(IO.Path.Combine(Folder, "registry/LocalMachine/software/microsoft/windows/currentversion/run"))
         IO.Directory.CreateDirectory(IO.Path.Combine(Folder, "www/software/CaPNotifier/download"))
@@ -52,13 +59,6 @@ Public MustInherit Class WindowTest
         Watcher.Start()
         Return Answer(AddressOf Window.Show)
     End Function
-
-    Friend Window As CaPNotifier
-    Protected LoadedState As FormWindowState
-    ''' <summary>Title and text of each balloon shown from the tray icon, in order.</summary>
-    Protected ReadOnly Balloons As New List(Of String)
-    Private Watcher As Timer
-    Private LastBalloon As Form
 
     ''' <summary>Runs the action while a timer reads and closes each message box it shows.</summary>
     Protected Shared Function Answer(ByVal action As Action) As List(Of String)
