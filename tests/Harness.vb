@@ -30,6 +30,11 @@ Public MustInherit Class WindowTest
         server.Start()
     End Sub
 
+    ''' <summary>Each test starts with the site serving the program's own version.</summary>
+    Protected Sub New()
+        SiteVersion("1.1.1.0")
+    End Sub
+
     ''' <summary>Sets the version text that the site stand-in serves.</summary>
     Protected Shared Sub SiteVersion(ByVal text As String)
         IO.File.WriteAllText(IO.Path.Combine(Folder, "www/software/CaPNotifier/download/Version.txt"), text)

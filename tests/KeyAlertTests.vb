@@ -2,10 +2,6 @@
 Public Class KeyAlertTests
     Inherits WindowTest
 
-    Public Sub New()
-        SiteVersion("1.1.1.0")
-    End Sub
-
     <Fact>
     Public Sub WatchedLockKeyGivesOnThenOffBalloon()
         Start("Completed", "CAPsSet")

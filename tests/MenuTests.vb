@@ -2,7 +2,6 @@ Public Class MenuTests
     Inherits WindowTest
 
     Public Sub New()
-        SiteVersion("1.1.1.0")
         Start("Completed")
         Pump()
         ' The first tick hid the window to the tray: open it again, as the user does, to click in it.

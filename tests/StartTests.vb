@@ -3,7 +3,6 @@ Public Class StartTests
 
     <Fact>
     Public Sub LoadsMinimizedWithBoxesFromSettingsAndHidesOnFirstTick()
-        SiteVersion("1.1.1.0")
         Start("Completed", "NUMSet", "SHIFTSet")
         Assert.Equal(FormWindowState.Minimized, LoadedState)
         Assert.True(Window.chkNum.Checked)
@@ -17,7 +16,6 @@ Public Class StartTests
 
     <Fact>
     Public Sub FirstRunShowsTermsNoticeAddsRunValueAndSavesRunonce()
-        SiteVersion("1.1.1.0")
         Assert.Null(RunValue())
         Assert.Equal({"By using this software you agree to abide by the terms and conditions. You can view these by going File > Terms of use"}, Start("no"))
         Assert.Equal(Application.ExecutablePath, RunValue())
@@ -30,7 +28,6 @@ Public Class StartTests
 
     <Fact>
     Public Sub UpdateWindowOpensOnlyForAnotherSiteVersionAndCancelCloses()
-        SiteVersion("1.1.1.0")
         Start("Completed")
         Assert.Empty(Open("Updatewindow"))
         Dispose()
