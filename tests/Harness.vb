@@ -10,6 +10,7 @@ Public MustInherit Class WindowTest
     Protected Shared ReadOnly Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "capslock-tests-" & Guid.NewGuid().ToString("N"))
     Friend Shared ReadOnly Settings As Caps_Lock_Key_Version_1.My.MySettings = Caps_Lock_Key_Version_1.My.MySettings.Default
     Protected Const RunKey As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\Run"
+    Private Shared ReadOnly BrowserLog As String = IO.Path.Combine(Folder, "browser.log")
 
     Friend Window As CaPNotifier
     Protected LoadedState As FormWindowState
@@ -24,6 +25,10 @@ Public MustInherit Class WindowTest
         Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", IO.Path.Combine(Folder, "registry"))
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", IO.Path.Combine(Folder, "data"))
         Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:18071/")
+        ' Web pages open in the browser stand-in stubs/xdg-open, which notes each address in BROWSER_LOG.
+        Dim stubs = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs"))
+        Environment.SetEnvironmentVariable("PATH", stubs & IO.Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
+        Environment.SetEnvironmentVariable("BROWSER_LOG", BrowserLog)
         Dim listener = Site.Listen("18071")
         Dim server As New Threading.Thread(Sub() Site.Serve(listener, IO.Path.Combine(Folder, "www")))
         server.IsBackground = True
@@ -81,6 +86,18 @@ Public MustInherit Class WindowTest
         Return texts
     End Function
 
+    ''' <summary>Runs the click and returns the addresses that the web browser was given, once one comes.</summary>
+    Protected Shared Function Browsed(ByVal click As Action) As String()
+        IO.File.Delete(BrowserLog)
+        click()
+        Dim until = Date.Now.AddSeconds(3)
+        Do Until IO.File.Exists(BrowserLog) OrElse Date.Now > until
+            Pump(50)
+        Loop
+        Pump(200)
+        Return If(IO.File.Exists(BrowserLog), IO.File.ReadAllLines(BrowserLog), {})
+    End Function
+
     ''' <summary>The open windows whose class has this name.</summary>
     Protected Shared Function Open(ByVal name As String) As List(Of Form)
         Return Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = name).ToList()
@@ -99,9 +116,7 @@ Public MustInherit Class WindowTest
 
     ''' <summary>Presses or holds keys on the X server as a keyboard does, then pumps.</summary>
     Protected Shared Sub Press(ByVal arguments As String)
-        Using xdotool = Process.Start(New ProcessStartInfo("xdotool", arguments) With {.UseShellExecute = False})
-            xdotool.WaitForExit()
-        End Using
+        Shell("xdotool " & arguments, AppWinStyle.Hide, True)
         Pump()
     End Sub
 

@@ -17,6 +17,17 @@ Public Class MenuTests
     End Sub
 
     <Fact>
+    Public Sub UpdateButtonClosesWithOkAndOpensDownloadAddress()
+        SiteVersion("1.2.0.0")
+        Window.CheckForUpdatesToolStripMenuItem1.PerformClick()
+        Dim update = CType(Open("Updatewindow").Single(), Updatewindow)
+        Dim pages = Browsed(AddressOf update.OK_Button.PerformClick)
+        Assert.Equal(DialogResult.OK, update.DialogResult)
+        Assert.Empty(Open("Updatewindow"))
+        Assert.Matches("^http://www\.\w+\.com/software/CaPNotifier/download/\?type=update&version=1\.0\.0\.2$", pages.Single())
+    End Sub
+
+    <Fact>
     Public Sub SaveStoresBoxesAndStartOnStartupRunValue()
         Window.chkCaps.Checked = True
         Window.chkStartup.Checked = True
@@ -63,6 +74,13 @@ Public Class MenuTests
         Assert.Single(Open("Terms"))
         Assert.Contains("Version 1.1.1.0", CType(Open("About").Single(), About).Details.Text)
         Assert.Single(Open("Update_log"))
+    End Sub
+
+    <Fact>
+    Public Sub ReportErrorDeveloperSiteAndDonateOpenTheirAddresses()
+        Assert.Equal({"http://www.developer.example/software/CaPNotifier/improve"}, Browsed(AddressOf Window.errorreport.PerformClick))
+        Assert.Equal({"http://www.developer.example"}, Browsed(AddressOf Window.GoToDeveloperSiteToolStripMenuItem.PerformClick))
+        Assert.Equal({"http://www.developer.example/software/CaPNotifier/donate/index.php"}, Browsed(AddressOf Window.DonateToolStripMenuItem.PerformClick))
     End Sub
 
 End Class

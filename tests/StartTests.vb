@@ -34,7 +34,7 @@ Public Class StartTests
         SiteVersion("1.2.0.0")
         Start("Completed")
         Dim update = CType(Open("Updatewindow").Single(), Updatewindow)
-        update.Cancel_Button.PerformClick()
+        Assert.Empty(Browsed(AddressOf update.Cancel_Button.PerformClick))
         Assert.Equal(DialogResult.Cancel, update.DialogResult)
         Assert.Empty(Open("Updatewindow"))
     End Sub
