@@ -140,8 +140,8 @@ Public Class CaPNotifier
     End Sub
 
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        ' Every close request is cancelled, so the form hides to the tray and the process keeps
-        ' running.
+        ' Every close request but Exit's, which removes this handler first, is cancelled, so the
+        ' form hides to the tray and the process keeps running.
         e.Cancel = True
 
         Me.WindowState = FormWindowState.Minimized
@@ -335,6 +335,7 @@ Public Class CaPNotifier
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        RemoveHandler MyBase.FormClosing, AddressOf Form1_FormClosing
         Me.Close()
     End Sub
 

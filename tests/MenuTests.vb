@@ -54,7 +54,7 @@ Public Class MenuTests
     End Sub
 
     <Fact>
-    Public Sub TrayDoubleClickShowsWindowAndCloseOrExitHidesIt()
+    Public Sub TrayDoubleClickShowsWindowCloseHidesItAndExitCloses()
         Window.Hide()
         Window.num.GetType().GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Window.num, {New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)})
         Assert.True(Window.Visible)
@@ -62,8 +62,7 @@ Public Class MenuTests
         Assert.False(Window.Visible)
         Window.Show()
         Window.ExitToolStripMenuItem.PerformClick()
-        Assert.False(Window.Visible)
-        Assert.False(Window.IsDisposed)
+        Assert.True(Window.IsDisposed)
     End Sub
 
     <Fact>
