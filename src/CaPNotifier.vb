@@ -111,7 +111,12 @@ Public Class CaPNotifier
             Dim myWebClient As New WebClient
             Dim versionnumber As String
 
-            versionnumber = myWebClient.DownloadString("http://www.developer.example/software/CaPNotifier/download/Version.txt")
+            ' A site that cannot be reached or answers with an error skips the check.
+            Try
+                versionnumber = myWebClient.DownloadString("http://www.developer.example/software/CaPNotifier/download/Version.txt")
+            Catch ex As WebException
+                Exit Sub
+            End Try
 
 
             If Not String.Equals(versionnumber, thisversion) Then
@@ -365,7 +370,12 @@ Public Class CaPNotifier
             Dim myWebClient As New WebClient
             Dim versionnumber As String
 
-            versionnumber = myWebClient.DownloadString("http://www.developer.example/software/CaPNotifier/download/Version.txt")
+            Try
+                versionnumber = myWebClient.DownloadString("http://www.developer.example/software/CaPNotifier/download/Version.txt")
+            Catch ex As WebException
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+                Exit Sub
+            End Try
 
 
             If Not String.Equals(versionnumber, thisversion) Then

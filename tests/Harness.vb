@@ -40,9 +40,10 @@ Public MustInherit Class WindowTest
         SiteVersion("1.1.1.0")
     End Sub
 
-    ''' <summary>Sets the version text that the site stand-in serves.</summary>
+    ''' <summary>Sets the version text that the site stand-in serves. With Nothing it serves none and answers 404.</summary>
     Protected Shared Sub SiteVersion(ByVal text As String)
-        IO.File.WriteAllText(IO.Path.Combine(Folder, "www/software/CaPNotifier/download/Version.txt"), text)
+        Dim file = IO.Path.Combine(Folder, "www/software/CaPNotifier/download/Version.txt")
+        If text Is Nothing Then IO.File.Delete(file) Else IO.File.WriteAllText(file, text)
     End Sub
 
     ''' <summary>
@@ -70,9 +71,14 @@ Public MustInherit Class WindowTest
         Return Answer(AddressOf Window.Show)
     End Function
 
-    ''' <summary>Runs the action while a timer reads and closes each message box it shows.</summary>
+    ''' <summary>
+    ''' Runs the action while a timer reads and closes each message box it shows. The message of an
+    ''' exception that escapes a window's handler, which Windows shows in a box of its own, is noted too.
+    ''' </summary>
     Protected Shared Function Answer(ByVal action As Action) As List(Of String)
         Dim texts As New List(Of String)
+        Dim thrown As Threading.ThreadExceptionEventHandler = Sub(sender, e) texts.Add(e.Exception.Message)
+        AddHandler Application.ThreadException, thrown
         Using timer As New Timer With {.Interval = 50}
             AddHandler timer.Tick, Sub()
                                        For Each box In Open("MessageBoxForm")
@@ -83,6 +89,7 @@ Public MustInherit Class WindowTest
             timer.Start()
             action()
         End Using
+        RemoveHandler Application.ThreadException, thrown
         Return texts
     End Function
 

@@ -11,6 +11,8 @@ Public Class MenuTests
     <Fact>
     Public Sub CheckForUpdatesSaysUpToDateOrOpensUpdateWindow()
         Assert.Equal({"This software is upto date"}, Answer(AddressOf Window.CheckForUpdatesToolStripMenuItem1.PerformClick))
+        SiteVersion(Nothing)
+        Assert.Equal({"The remote server returned an error: (404) Not Found."}, Answer(AddressOf Window.CheckForUpdatesToolStripMenuItem1.PerformClick))
         SiteVersion("1.2.0.0")
         Assert.Empty(Answer(AddressOf Window.CheckForUpdatesToolStripMenuItem1.PerformClick))
         Assert.Single(Open("Updatewindow"))

@@ -31,6 +31,11 @@ Public Class StartTests
         Start("Completed")
         Assert.Empty(Open("Updatewindow"))
         Dispose()
+        ' A site that answers with an error leaves the start as it is, with no update window.
+        SiteVersion(Nothing)
+        Assert.Empty(Start("Completed"))
+        Assert.Empty(Open("Updatewindow"))
+        Dispose()
         SiteVersion("1.2.0.0")
         Start("Completed")
         Dim update = CType(Open("Updatewindow").Single(), Updatewindow)
