@@ -175,7 +175,7 @@ Public Class CaPNotifier
         Else
             numdynamic = "0"
         End If
-        If My.Computer.Keyboard.NumLock Then
+        If My.Computer.Keyboard.CapsLock Then
             capdynamic = "1"
         Else
             capdynamic = "0"
