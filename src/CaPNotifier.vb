@@ -98,9 +98,15 @@ Public Class CaPNotifier
         If String.Equals(Runonce, no) Then
             MsgBox("By using this software you agree to abide by the terms and conditions. You can view these by going File > Terms of use", MsgBoxStyle.Exclamation)
             ' OpenSubKey returns Nothing if the key is missing, and writing under LocalMachine
-            ' needs write access to that key. The value name is the product name, which is the
-            ' same one save_Click sets or deletes.
-            My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True).SetValue(Application.ProductName, Application.ExecutablePath)
+            ' needs write access to that key: without it the entry is left out and Runonce is still
+            ' saved. The value name is the product name, which is the same one save_Click sets or
+            ' deletes.
+            Try
+                Using runKey = My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+                    runKey.SetValue(Application.ProductName, Application.ExecutablePath)
+                End Using
+            Catch ex As System.Security.SecurityException
+            End Try
             My.Settings.Runonce = "Completed"
             My.Settings.Save()
         End If
@@ -427,16 +433,24 @@ Public Class CaPNotifier
             My.Settings.ALTSet = no
         End If
 
-        If chkStartup.CheckState = CheckState.Checked Then
-            ' The registry is written before My.Settings.Save. If this throws, none of the ticked
-            ' choices above are saved.
-            My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True).SetValue(Application.ProductName, Application.ExecutablePath)
-            My.Settings.STARTUPSet = yes
-        Else
-            ' Passing False means no error is raised when the entry does not exist.
-            My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True).DeleteValue(Application.ProductName, False)
-            My.Settings.STARTUPSet = no
-        End If
+        ' The registry is written before My.Settings.Save. Without write access to the Run key,
+        ' the user is told, STARTUPSet stays as it was and the other choices are still saved.
+        Try
+            If chkStartup.CheckState = CheckState.Checked Then
+                Using runKey = My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+                    runKey.SetValue(Application.ProductName, Application.ExecutablePath)
+                End Using
+                My.Settings.STARTUPSet = yes
+            Else
+                ' Passing False means no error is raised when the entry does not exist.
+                Using runKey = My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+                    runKey.DeleteValue(Application.ProductName, False)
+                End Using
+                My.Settings.STARTUPSet = no
+            End If
+        Catch ex As System.Security.SecurityException
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+        End Try
         My.Settings.Save()
 
         MsgBox("Your settings have been saved.", MsgBoxStyle.Exclamation)
