@@ -102,9 +102,7 @@ Public Class CaPNotifier
             ' saved. The value name is the product name, which is the same one save_Click sets or
             ' deletes.
             Try
-                Using runKey = My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
-                    runKey.SetValue(Application.ProductName, Application.ExecutablePath)
-                End Using
+                AddCurrentKey(Application.ProductName, Application.ExecutablePath)
             Catch ex As System.Security.SecurityException
             End Try
             My.Settings.Runonce = "Completed"
@@ -437,15 +435,10 @@ Public Class CaPNotifier
         ' the user is told, STARTUPSet stays as it was and the other choices are still saved.
         Try
             If chkStartup.CheckState = CheckState.Checked Then
-                Using runKey = My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
-                    runKey.SetValue(Application.ProductName, Application.ExecutablePath)
-                End Using
+                AddCurrentKey(Application.ProductName, Application.ExecutablePath)
                 My.Settings.STARTUPSet = yes
             Else
-                ' Passing False means no error is raised when the entry does not exist.
-                Using runKey = My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
-                    runKey.DeleteValue(Application.ProductName, False)
-                End Using
+                RemoveCurrentKey(Application.ProductName)
                 My.Settings.STARTUPSet = no
             End If
         Catch ex As System.Security.SecurityException
@@ -457,15 +450,17 @@ Public Class CaPNotifier
     End Sub
     Private Sub AddCurrentKey(ByVal name As String, ByVal path As String)
         Dim currentKey As RegistryKey
-        ' Registry key names ignore case, so this opens the same Run key as the "SOFTWARE\..."
-        ' paths above. It is Nothing if that key is missing.
+        ' The Run key that Load and save_Click write. It is Nothing if that key is missing.
         currentKey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
         currentKey.SetValue(name, path)
+        currentKey.Close()
     End Sub
 
     Private Sub RemoveCurrentKey(ByVal name As String)
         Dim currentKey As RegistryKey
         currentKey = Registry.LocalMachine.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
+        ' Passing False means no error is raised when the entry does not exist.
         currentKey.DeleteValue(name, False)
+        currentKey.Close()
     End Sub
 End Class
