@@ -148,7 +148,7 @@ Public Class CaPNotifier
 
     End Sub
 
-    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub CaPNotifier_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Every close request but Exit's, which removes this handler first, is cancelled, so the
         ' form hides to the tray and the process keeps running.
         e.Cancel = True
@@ -344,7 +344,7 @@ Public Class CaPNotifier
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
-        RemoveHandler MyBase.FormClosing, AddressOf Form1_FormClosing
+        RemoveHandler MyBase.FormClosing, AddressOf CaPNotifier_FormClosing
         Me.Close()
     End Sub
 
@@ -356,7 +356,7 @@ Public Class CaPNotifier
         System.Diagnostics.Process.Start("http://www.developer.example")
     End Sub
 
-    Private Sub errorreport_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles errorreport.Click
+    Private Sub errorreport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles errorreport.Click
         System.Diagnostics.Process.Start("http://www.developer.example/software/CaPNotifier/improve")
     End Sub
 
