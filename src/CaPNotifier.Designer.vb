@@ -24,7 +24,7 @@ Partial Class CaPNotifier
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(CaPNotifier))
-        Me.num = New System.Windows.Forms.NotifyIcon(Me.components)
+        Me.trayIcon = New System.Windows.Forms.NotifyIcon(Me.components)
         Me.calibrate = New System.Windows.Forms.Button()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -62,11 +62,11 @@ Partial Class CaPNotifier
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'num
+        'trayIcon
         '
-        Me.num.Icon = CType(resources.GetObject("num.Icon"), System.Drawing.Icon)
-        Me.num.Text = "CaPNotifier"
-        Me.num.Visible = True
+        Me.trayIcon.Icon = CType(resources.GetObject("trayIcon.Icon"), System.Drawing.Icon)
+        Me.trayIcon.Text = "CaPNotifier"
+        Me.trayIcon.Visible = True
         '
         'calibrate
         '
@@ -421,7 +421,7 @@ Partial Class CaPNotifier
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents force As System.Windows.Forms.Button
-    Public WithEvents num As System.Windows.Forms.NotifyIcon
+    Public WithEvents trayIcon As System.Windows.Forms.NotifyIcon
     Friend WithEvents DonateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Ad As System.Windows.Forms.WebBrowser
     Friend WithEvents chkNum As System.Windows.Forms.CheckBox

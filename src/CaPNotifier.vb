@@ -142,7 +142,7 @@ Public Class CaPNotifier
 
 
 
-    Private Sub num_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles num.MouseDoubleClick
+    Private Sub num_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles trayIcon.MouseDoubleClick
         Me.Show()
         Me.WindowState = FormWindowState.Normal
 
@@ -224,11 +224,11 @@ Public Class CaPNotifier
                 If My.Computer.Keyboard.CapsLock Then
                     ' A newer balloon replaces the one showing. If several watched keys change in
                     ' one tick, the last block to run here is the one left on screen.
-                    num.ShowBalloonTip(1000, "Caps Lock", "Caps lock was switched ON", ToolTipIcon.Info)
+                    trayIcon.ShowBalloonTip(1000, "Caps Lock", "Caps lock was switched ON", ToolTipIcon.Info)
                     capfixed = "1"
                 Else
                     capfixed = "0"
-                    num.ShowBalloonTip(1000, "Caps Lock", "Caps lock was switched OFF", ToolTipIcon.Info)
+                    trayIcon.ShowBalloonTip(1000, "Caps Lock", "Caps lock was switched OFF", ToolTipIcon.Info)
                 End If
             End If
 
@@ -246,11 +246,11 @@ Public Class CaPNotifier
             Else
                 If My.Computer.Keyboard.NumLock Then
                     numfixed = "1"
-                    num.ShowBalloonTip(1000, "Number Lock", "Number lock was switched ON", ToolTipIcon.Info)
+                    trayIcon.ShowBalloonTip(1000, "Number Lock", "Number lock was switched ON", ToolTipIcon.Info)
 
                 Else
                     numfixed = "0"
-                    num.ShowBalloonTip(1000, "Number Lock", "Number lock was switched OFF", ToolTipIcon.Info)
+                    trayIcon.ShowBalloonTip(1000, "Number Lock", "Number lock was switched OFF", ToolTipIcon.Info)
                 End If
             End If
         End If
@@ -266,11 +266,11 @@ Public Class CaPNotifier
                 'nothing 
             Else
                 If My.Computer.Keyboard.ScrollLock Then
-                    num.ShowBalloonTip(1000, "Scroll Lock", "Scroll lock was switched ON", ToolTipIcon.Info)
+                    trayIcon.ShowBalloonTip(1000, "Scroll Lock", "Scroll lock was switched ON", ToolTipIcon.Info)
                     scrollfixed = "1"
                 Else
                     scrollfixed = "0"
-                    num.ShowBalloonTip(1000, "Scroll Lock", "Scroll lock was switched OFF", ToolTipIcon.Info)
+                    trayIcon.ShowBalloonTip(1000, "Scroll Lock", "Scroll lock was switched OFF", ToolTipIcon.Info)
                 End If
             End If
 
@@ -288,11 +288,11 @@ Public Class CaPNotifier
                 'nothing 
             Else
                 If My.Computer.Keyboard.CtrlKeyDown Then
-                    num.ShowBalloonTip(1000, "Control Key", "Control Key Is SUPRESSED", ToolTipIcon.Info)
+                    trayIcon.ShowBalloonTip(1000, "Control Key", "Control Key Is SUPRESSED", ToolTipIcon.Info)
                     controlfixed = "1"
                 Else
                     controlfixed = "0"
-                    num.ShowBalloonTip(1000, "Control Key", "Control Key is RELEASED", ToolTipIcon.Info)
+                    trayIcon.ShowBalloonTip(1000, "Control Key", "Control Key is RELEASED", ToolTipIcon.Info)
                 End If
             End If
 
@@ -309,11 +309,11 @@ Public Class CaPNotifier
                 'nothing 
             Else
                 If My.Computer.Keyboard.ShiftKeyDown Then
-                    num.ShowBalloonTip(1000, "Shift Key", "Shift Key Is SUPRESSED", ToolTipIcon.Info)
+                    trayIcon.ShowBalloonTip(1000, "Shift Key", "Shift Key Is SUPRESSED", ToolTipIcon.Info)
                     shiftfixed = "1"
                 Else
                     shiftfixed = "0"
-                    num.ShowBalloonTip(1000, "Shift Key", "Shift Key is RELEASED", ToolTipIcon.Info)
+                    trayIcon.ShowBalloonTip(1000, "Shift Key", "Shift Key is RELEASED", ToolTipIcon.Info)
                 End If
             End If
 
@@ -330,11 +330,11 @@ Public Class CaPNotifier
                 'nothing 
             Else
                 If My.Computer.Keyboard.AltKeyDown Then
-                    num.ShowBalloonTip(1000, "Alt Key", "Alt Key Is SUPRESSED", ToolTipIcon.Info)
+                    trayIcon.ShowBalloonTip(1000, "Alt Key", "Alt Key Is SUPRESSED", ToolTipIcon.Info)
                     altfixed = "1"
                 Else
                     altfixed = "0"
-                    num.ShowBalloonTip(1000, "Alt Key", "Alt Key is RELEASED", ToolTipIcon.Info)
+                    trayIcon.ShowBalloonTip(1000, "Alt Key", "Alt Key is RELEASED", ToolTipIcon.Info)
                 End If
             End If
 

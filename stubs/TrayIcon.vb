@@ -3,8 +3,8 @@
 ' container. Left to Mono's finalizer, it hangs or fails the program's exit.
 Partial Class CaPNotifier
 
-    Private Sub TrayIcon_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
-        num.Dispose()
+    Private Sub CaPNotifier_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
+        trayIcon.Dispose()
     End Sub
 
 End Class

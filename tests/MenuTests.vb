@@ -58,7 +58,7 @@ Public Class MenuTests
     <Fact>
     Public Sub TrayDoubleClickShowsWindowCloseHidesItAndExitCloses()
         Window.Hide()
-        Window.num.GetType().GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Window.num, {New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)})
+        Window.trayIcon.GetType().GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Window.trayIcon, {New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)})
         Assert.True(Window.Visible)
         Window.Close()
         Assert.False(Window.Visible)
