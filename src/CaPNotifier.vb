@@ -142,7 +142,7 @@ Public Class CaPNotifier
 
 
 
-    Private Sub num_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles trayIcon.MouseDoubleClick
+    Private Sub trayIcon_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles trayIcon.MouseDoubleClick
         Me.Show()
         Me.WindowState = FormWindowState.Normal
 
